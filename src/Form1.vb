@@ -1,0 +1,81 @@
+Public Class Form1
+	Private Sub Form1_DragDrop(sender As Object, e As DragEventArgs) Handles Me.DragDrop
+		Dim files() As String = e.Data.GetData(DataFormats.FileDrop)
+		' Disabled while renaming so the inputs can't change partway through a drop.
+		Me.Enabled = False
+		For Each pass In files
+			Renamer(pass)
+		Next
+		Me.Enabled = True
+	End Sub
+	Private Sub Form1_DragEnter(sender As Object, e As DragEventArgs) Handles Me.DragEnter
+		If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+			e.Effect = DragDropEffects.Copy
+		End If
+	End Sub
+	Private Sub Renamer(pass As String)
+		If System.IO.File.Exists(pass) Then
+			'ファイル
+			FileRenamer(pass)
+		ElseIf System.IO.Directory.Exists(pass) Then
+			'フォルダ
+			If 再帰.Checked = True Then
+				For Each item In System.IO.Directory.GetFiles(pass)
+					Renamer(item)
+				Next
+				For Each item In System.IO.Directory.GetDirectories(pass)
+					Renamer(item)
+				Next
+			End If
+			' Runs after the contents, because their paths were built from the old folder name;
+			' renaming the folder first would break them.
+			DirectoryRenamer(pass)
+		End If
+	End Sub
+	Private Sub FileRenamer(pass As String)
+		' Only the part before the extension is edited: "a.txt" with prefix "x_" and suffix "_1"
+		' becomes "x_a_1.txt".
+		Dim name As String = System.IO.Path.GetFileNameWithoutExtension(pass)
+		Dim extension As String = System.IO.Path.GetExtension(pass)
+		Dim directoryname As String = System.IO.Path.GetDirectoryName(pass)
+		If 置換元.Text <> "" Then
+			name = Replace(name, 置換元.Text, 置換先.Text)
+		End If
+		name = 先頭付加.Text & name
+		name = name & 末尾付加.Text
+		If pass <> (directoryname & "\" & name & extension) Then
+			If System.IO.File.Exists(directoryname & "\" & name & extension) Then
+				' On a clash the item is left as is and the remaining items still run.
+				MsgBox("「" & System.IO.Path.GetFileName(pass) & "」を「" & name & extension & "」に改名しようと思ったら同じ名前のやつがありました。")
+			Else
+				Try
+					System.IO.File.Move(pass, directoryname & "\" & name & extension)
+				Catch ex As Exception
+					MsgBox(ex.Message)
+				End Try
+			End If
+		End If
+	End Sub
+	Private Sub DirectoryRenamer(pass As String)
+		If フォルダ.Checked = True Then
+			Dim name As String = System.IO.Path.GetFileName(pass)
+			Dim directoryname As String = System.IO.Path.GetDirectoryName(pass)
+			If 置換元.Text <> "" Then
+				name = Replace(name, 置換元.Text, 置換先.Text)
+			End If
+			name = 先頭付加.Text & name
+			name = name & 末尾付加.Text
+			If name <> System.IO.Path.GetFileName(pass) Then
+				If System.IO.Directory.Exists(directoryname & "\" & name) Then
+					MsgBox("「" & System.IO.Path.GetFileName(pass) & "」を「" & name & "」に改名しようと思ったら同じ名前のやつがありました。")
+				Else
+					Try
+						System.IO.Directory.Move(pass, directoryname & "\" & name)
+					Catch ex As Exception
+						MsgBox(ex.Message)
+					End Try
+				End If
+			End If
+		End If
+	End Sub
+End Class
