@@ -43,13 +43,13 @@ Public Class Form1
 		End If
 		name = 先頭付加.Text & name
 		name = name & 末尾付加.Text
-		If pass <> (directoryname & "\" & name & extension) Then
-			If System.IO.File.Exists(directoryname & "\" & name & extension) Then
+		If pass <> (System.IO.Path.Combine(directoryname, name & extension)) Then
+			If System.IO.File.Exists(System.IO.Path.Combine(directoryname, name & extension)) Then
 				' On a clash the item is left as is and the remaining items still run.
 				MsgBox("「" & System.IO.Path.GetFileName(pass) & "」を「" & name & extension & "」に改名しようと思ったら同じ名前のやつがありました。")
 			Else
 				Try
-					System.IO.File.Move(pass, directoryname & "\" & name & extension)
+					System.IO.File.Move(pass, System.IO.Path.Combine(directoryname, name & extension))
 				Catch ex As Exception
 					MsgBox(ex.Message)
 				End Try
@@ -66,11 +66,11 @@ Public Class Form1
 			name = 先頭付加.Text & name
 			name = name & 末尾付加.Text
 			If name <> System.IO.Path.GetFileName(pass) Then
-				If System.IO.Directory.Exists(directoryname & "\" & name) Then
+				If System.IO.Directory.Exists(System.IO.Path.Combine(directoryname, name)) Then
 					MsgBox("「" & System.IO.Path.GetFileName(pass) & "」を「" & name & "」に改名しようと思ったら同じ名前のやつがありました。")
 				Else
 					Try
-						System.IO.Directory.Move(pass, directoryname & "\" & name)
+						System.IO.Directory.Move(pass, System.IO.Path.Combine(directoryname, name))
 					Catch ex As Exception
 						MsgBox(ex.Message)
 					End Try
