@@ -34,6 +34,24 @@ Public Class RenameTests
 	End Function
 
 	<Fact>
+	Public Sub ProgramStartsAndShowsItsWindow()
+		' The program's own start, until a timer in its message loop finds the window and closes it.
+		Dim shown As Form = Nothing
+		Using timer As New Timer With {.Interval = 100}
+			AddHandler timer.Tick, Sub()
+									   For Each window In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
+										   shown = window
+										   window.Close()
+									   Next
+								   End Sub
+			timer.Start()
+			GetType(ReN.Form1).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}})
+		End Using
+		Assert.IsType(Of ReN.Form1)(shown)
+		Assert.Equal("ReN", shown.Text)
+	End Sub
+
+	<Fact>
 	Public Sub DroppedFilesAreRenamedKeepingTheirExtension()
 		Dim folder = NewFolder("cat.txt", "dog.log")
 		Using form As New DropForm("a", "b", "x_", "_1")
