@@ -33,22 +33,27 @@ Public Class RenameTests
 		Return String.Join("|", System.IO.Directory.GetFiles(folder, "*", System.IO.SearchOption.AllDirectories).Select(Function(f) f.Substring(folder.Length + 1)).OrderBy(Function(f) f, StringComparer.Ordinal))
 	End Function
 
-	<Fact>
-	Public Sub ProgramStartsAndShowsItsWindow()
-		' The program's own start, until a timer in its message loop finds the window and closes it.
-		Dim shown As Form = Nothing
+	' Runs the action, closing each window that shows meanwhile (MsgBox and Application.Run block until then)
+	' from a timer in their own message loop; returns the windows closed.
+	Private Shared Function ClosingEachWindow(action As Action) As List(Of Form)
+		Dim closed As New List(Of Form)
 		Using timer As New Timer With {.Interval = 100}
 			AddHandler timer.Tick, Sub()
 									   For Each window In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
-										   shown = window
+										   closed.Add(window)
 										   window.Close()
 									   Next
 								   End Sub
 			timer.Start()
-			GetType(ReN.Form1).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}})
+			action()
 		End Using
-		Assert.IsType(Of ReN.Form1)(shown)
-		Assert.Equal("ReN", shown.Text)
+		Return closed
+	End Function
+
+	<Fact>
+	Public Sub ProgramStartsAndShowsItsWindow()
+		Dim shown = ClosingEachWindow(Sub() GetType(ReN.Form1).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
+		Assert.Equal("ReN", Assert.IsType(Of ReN.Form1)(Assert.Single(shown)).Text)
 	End Sub
 
 	<Fact>
@@ -81,21 +86,11 @@ Public Class RenameTests
 	Public Sub ClashAndFailedMoveAreReportedAndTheRestStillRuns()
 		' a.txt clashes with b.txt; folder "a" cannot be moved onto the file "b"; ca.txt is free.
 		Dim folder = NewFolder("a.txt", "b.txt", "b", "a/keep.txt", "ca.txt")
-		Dim shown As Integer = 0
+		Dim shown As List(Of Form)
 		Using form As New DropForm("a", "b", "", "", folders:=True)
-			' MsgBox blocks until closed: close each message box from a timer in its own loop.
-			Dim timer As New Timer With {.Interval = 100}
-			AddHandler timer.Tick, Sub()
-									   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
-										   box.Close()
-										   shown += 1
-									   Next
-								   End Sub
-			timer.Start()
-			form.Drop(System.IO.Path.Combine(folder, "a.txt"), System.IO.Path.Combine(folder, "a"), System.IO.Path.Combine(folder, "ca.txt"))
-			timer.Dispose()
+			shown = ClosingEachWindow(Sub() form.Drop(System.IO.Path.Combine(folder, "a.txt"), System.IO.Path.Combine(folder, "a"), System.IO.Path.Combine(folder, "ca.txt")))
 		End Using
-		Assert.Equal(2, shown)
+		Assert.Equal(2, shown.Count)
 		Assert.Equal("a.txt|a/keep.txt|b|b.txt|cb.txt", Listing(folder))
 		Assert.Equal("a.txt", System.IO.File.ReadAllText(System.IO.Path.Combine(folder, "a.txt")))
 		Assert.Equal("b.txt", System.IO.File.ReadAllText(System.IO.Path.Combine(folder, "b.txt")))
