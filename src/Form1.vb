@@ -14,23 +14,28 @@ Public Class Form1
 		End If
 	End Sub
 	Private Sub Renamer(pass As String)
-		If System.IO.File.Exists(pass) Then
-			'ファイル
-			FileRenamer(pass)
-		ElseIf System.IO.Directory.Exists(pass) Then
-			'フォルダ
-			If 再帰.Checked = True Then
-				For Each item In System.IO.Directory.GetFiles(pass)
-					Renamer(item)
-				Next
-				For Each item In System.IO.Directory.GetDirectories(pass)
-					Renamer(item)
-				Next
+		' A folder that can't be listed is reported and left as is, like a failed move, and the rest still run.
+		Try
+			If System.IO.File.Exists(pass) Then
+				'ファイル
+				FileRenamer(pass)
+			ElseIf System.IO.Directory.Exists(pass) Then
+				'フォルダ
+				If 再帰.Checked = True Then
+					For Each item In System.IO.Directory.GetFiles(pass)
+						Renamer(item)
+					Next
+					For Each item In System.IO.Directory.GetDirectories(pass)
+						Renamer(item)
+					Next
+				End If
+				' Runs after the contents, because their paths were built from the old folder name;
+				' renaming the folder first would break them.
+				DirectoryRenamer(pass)
 			End If
-			' Runs after the contents, because their paths were built from the old folder name;
-			' renaming the folder first would break them.
-			DirectoryRenamer(pass)
-		End If
+		Catch ex As Exception
+			MsgBox(ex.Message)
+		End Try
 	End Sub
 	Private Sub FileRenamer(pass As String)
 		' Only the part before the extension is edited: "a.txt" with prefix "x_" and suffix "_1"

@@ -82,6 +82,14 @@ Public Class RenameTests
 		Assert.Equal(expected, Listing(folder))
 	End Sub
 
+	' libc: chmod, and setfsuid, which gives this thread's file access to another user, as root may list any folder.
+	<System.Runtime.InteropServices.DllImport("libc")>
+	Private Shared Function chmod(path As String, mode As Integer) As Integer
+	End Function
+	<System.Runtime.InteropServices.DllImport("libc")>
+	Private Shared Function setfsuid(uid As Integer) As Integer
+	End Function
+
 	<Fact>
 	Public Sub ClashAndFailedMoveAreReportedAndTheRestStillRuns()
 		' a.txt clashes with b.txt; folder "a" cannot be moved onto the file "b"; ca.txt is free.
@@ -94,5 +102,23 @@ Public Class RenameTests
 		Assert.Equal("a.txt|a/keep.txt|b|b.txt|cb.txt", Listing(folder))
 		Assert.Equal("a.txt", System.IO.File.ReadAllText(System.IO.Path.Combine(folder, "a.txt")))
 		Assert.Equal("b.txt", System.IO.File.ReadAllText(System.IO.Path.Combine(folder, "b.txt")))
+
+		' The subfolder "s" can't be listed: it is reported and left as is, the rest is renamed and the form is usable again.
+		folder = NewFolder("d/a.txt", "d/s/b.txt", "d/t/c.txt")
+		For Each path In {"", "d", "d/t"}
+			chmod(System.IO.Path.Combine(folder, path), &O777)
+		Next
+		chmod(System.IO.Path.Combine(folder, "d/s"), 0)
+		Using form As New DropForm("", "", "x_", "", folders:=True, inside:=True)
+			setfsuid(65534)
+			Try
+				shown = ClosingEachWindow(Sub() form.Drop(System.IO.Path.Combine(folder, "d")))
+			Finally
+				setfsuid(0)
+			End Try
+			Assert.True(form.Enabled)
+		End Using
+		Assert.Single(shown)
+		Assert.Equal("x_d/s/b.txt|x_d/x_a.txt|x_d/x_t/x_c.txt", Listing(folder))
 	End Sub
 End Class
