@@ -48,7 +48,7 @@ Public Class Form1
 		End If
 		name = 先頭付加.Text & name
 		name = name & 末尾付加.Text
-		If pass <> (System.IO.Path.Combine(directoryname, name & extension)) Then
+		If pass <> System.IO.Path.Combine(directoryname, name & extension) Then
 			If System.IO.File.Exists(System.IO.Path.Combine(directoryname, name & extension)) Then
 				' On a clash the item is left as is and the remaining items still run.
 				MsgBox("「" & System.IO.Path.GetFileName(pass) & "」を「" & name & extension & "」に改名しようと思ったら同じ名前のやつがありました。")
