@@ -3,8 +3,8 @@ Public Class Form1
 		Dim files() As String = e.Data.GetData(DataFormats.FileDrop)
 		' Disabled while renaming so the inputs can't change partway through a drop.
 		Me.Enabled = False
-		For Each pass In files
-			Renamer(pass)
+		For Each path In files
+			Renamer(path)
 		Next
 		Me.Enabled = True
 	End Sub
@@ -13,69 +13,69 @@ Public Class Form1
 			e.Effect = DragDropEffects.Copy
 		End If
 	End Sub
-	Private Sub Renamer(pass As String)
+	Private Sub Renamer(path As String)
 		' A folder that can't be listed is reported and left as is, like a failed move, and the rest still run.
 		Try
-			If System.IO.File.Exists(pass) Then
+			If System.IO.File.Exists(path) Then
 				'ファイル
-				FileRenamer(pass)
-			ElseIf System.IO.Directory.Exists(pass) Then
+				FileRenamer(path)
+			ElseIf System.IO.Directory.Exists(path) Then
 				'フォルダ
 				If 再帰.Checked = True Then
-					For Each item In System.IO.Directory.GetFiles(pass)
+					For Each item In System.IO.Directory.GetFiles(path)
 						Renamer(item)
 					Next
-					For Each item In System.IO.Directory.GetDirectories(pass)
+					For Each item In System.IO.Directory.GetDirectories(path)
 						Renamer(item)
 					Next
 				End If
 				' Runs after the contents, because their paths were built from the old folder name;
 				' renaming the folder first would break them.
-				DirectoryRenamer(pass)
+				DirectoryRenamer(path)
 			End If
 		Catch ex As Exception
 			MsgBox(ex.Message)
 		End Try
 	End Sub
-	Private Sub FileRenamer(pass As String)
+	Private Sub FileRenamer(path As String)
 		' Only the part before the extension is edited: "a.txt" with prefix "x_" and suffix "_1"
 		' becomes "x_a_1.txt".
-		Dim name As String = System.IO.Path.GetFileNameWithoutExtension(pass)
-		Dim extension As String = System.IO.Path.GetExtension(pass)
-		Dim directoryname As String = System.IO.Path.GetDirectoryName(pass)
+		Dim name As String = System.IO.Path.GetFileNameWithoutExtension(path)
+		Dim extension As String = System.IO.Path.GetExtension(path)
+		Dim directoryname As String = System.IO.Path.GetDirectoryName(path)
 		If 置換元.Text <> "" Then
 			name = Replace(name, 置換元.Text, 置換先.Text)
 		End If
 		name = 先頭付加.Text & name
 		name = name & 末尾付加.Text
-		If pass <> System.IO.Path.Combine(directoryname, name & extension) Then
+		If path <> System.IO.Path.Combine(directoryname, name & extension) Then
 			If System.IO.File.Exists(System.IO.Path.Combine(directoryname, name & extension)) Then
 				' On a clash the item is left as is and the remaining items still run.
-				MsgBox("「" & System.IO.Path.GetFileName(pass) & "」を「" & name & extension & "」に改名しようと思ったら同じ名前のやつがありました。")
+				MsgBox("「" & System.IO.Path.GetFileName(path) & "」を「" & name & extension & "」に改名しようと思ったら同じ名前のやつがありました。")
 			Else
 				Try
-					System.IO.File.Move(pass, System.IO.Path.Combine(directoryname, name & extension))
+					System.IO.File.Move(path, System.IO.Path.Combine(directoryname, name & extension))
 				Catch ex As Exception
 					MsgBox(ex.Message)
 				End Try
 			End If
 		End If
 	End Sub
-	Private Sub DirectoryRenamer(pass As String)
+	Private Sub DirectoryRenamer(path As String)
 		If フォルダ.Checked = True Then
-			Dim name As String = System.IO.Path.GetFileName(pass)
-			Dim directoryname As String = System.IO.Path.GetDirectoryName(pass)
+			Dim name As String = System.IO.Path.GetFileName(path)
+			Dim directoryname As String = System.IO.Path.GetDirectoryName(path)
 			If 置換元.Text <> "" Then
 				name = Replace(name, 置換元.Text, 置換先.Text)
 			End If
 			name = 先頭付加.Text & name
 			name = name & 末尾付加.Text
-			If name <> System.IO.Path.GetFileName(pass) Then
+			If name <> System.IO.Path.GetFileName(path) Then
 				If System.IO.Directory.Exists(System.IO.Path.Combine(directoryname, name)) Then
-					MsgBox("「" & System.IO.Path.GetFileName(pass) & "」を「" & name & "」に改名しようと思ったら同じ名前のやつがありました。")
+					MsgBox("「" & System.IO.Path.GetFileName(path) & "」を「" & name & "」に改名しようと思ったら同じ名前のやつがありました。")
 				Else
 					Try
-						System.IO.Directory.Move(pass, System.IO.Path.Combine(directoryname, name))
+						System.IO.Directory.Move(path, System.IO.Path.Combine(directoryname, name))
 					Catch ex As Exception
 						MsgBox(ex.Message)
 					End Try
